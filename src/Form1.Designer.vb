@@ -346,7 +346,7 @@ Partial Class Form1
         Me.Label16.Font = New System.Drawing.Font("Microsoft Sans Serif", 24.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label16.Location = New System.Drawing.Point(40, 108)
         Me.Label16.Name = "Label16"
-        Me.Label16.Size = New System.Drawing.Size(130, 32)
+        Me.Label16.Size = New System.Drawing.Size(130, 38)
         Me.Label16.TabIndex = 4
         Me.Label16.TextAlign = System.Drawing.ContentAlignment.TopRight
         '
@@ -376,7 +376,7 @@ Partial Class Form1
         Me.Label15.Font = New System.Drawing.Font("Microsoft Sans Serif", 24.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label15.Location = New System.Drawing.Point(40, 40)
         Me.Label15.Name = "Label15"
-        Me.Label15.Size = New System.Drawing.Size(130, 32)
+        Me.Label15.Size = New System.Drawing.Size(130, 38)
         Me.Label15.TabIndex = 1
         Me.Label15.TextAlign = System.Drawing.ContentAlignment.TopRight
         '
@@ -480,7 +480,7 @@ Partial Class Form1
         Me.k14.FlatStyle = System.Windows.Forms.FlatStyle.Popup
         Me.k14.Location = New System.Drawing.Point(84, 10)
         Me.k14.Name = "k14"
-        Me.k14.Size = New System.Drawing.Size(48, 20)
+        Me.k14.Size = New System.Drawing.Size(48, 22)
         Me.k14.TabIndex = 87
         Me.k14.Text = "14k"
         '
@@ -489,7 +489,7 @@ Partial Class Form1
         Me.k18.FlatStyle = System.Windows.Forms.FlatStyle.Popup
         Me.k18.Location = New System.Drawing.Point(162, 10)
         Me.k18.Name = "k18"
-        Me.k18.Size = New System.Drawing.Size(48, 20)
+        Me.k18.Size = New System.Drawing.Size(48, 22)
         Me.k18.TabIndex = 86
         Me.k18.Text = "18k"
         '
@@ -498,7 +498,7 @@ Partial Class Form1
         Me.k999.FlatStyle = System.Windows.Forms.FlatStyle.Popup
         Me.k999.Location = New System.Drawing.Point(238, 10)
         Me.k999.Name = "k999"
-        Me.k999.Size = New System.Drawing.Size(48, 20)
+        Me.k999.Size = New System.Drawing.Size(48, 22)
         Me.k999.TabIndex = 85
         Me.k999.Text = ".999"
         '
@@ -508,7 +508,7 @@ Partial Class Form1
         Me.k10.FlatStyle = System.Windows.Forms.FlatStyle.Popup
         Me.k10.Location = New System.Drawing.Point(8, 10)
         Me.k10.Name = "k10"
-        Me.k10.Size = New System.Drawing.Size(48, 20)
+        Me.k10.Size = New System.Drawing.Size(48, 22)
         Me.k10.TabIndex = 84
         Me.k10.Text = "10k"
         '
@@ -626,7 +626,7 @@ Partial Class Form1
         Me.Label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 48.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label1.Location = New System.Drawing.Point(10, 52)
         Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(276, 64)
+        Me.Label1.Size = New System.Drawing.Size(276, 76)
         Me.Label1.TabIndex = 67
         Me.Label1.Text = "000.00"
         Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -716,7 +716,7 @@ Partial Class Form1
         Me.Label33.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label33.Location = New System.Drawing.Point(6, 290)
         Me.Label33.Name = "Label33"
-        Me.Label33.Size = New System.Drawing.Size(40, 12)
+        Me.Label33.Size = New System.Drawing.Size(40, 14)
         Me.Label33.TabIndex = 110
         Me.Label33.Text = "Net"
         Me.Label33.TextAlign = System.Drawing.ContentAlignment.TopRight
@@ -726,7 +726,7 @@ Partial Class Form1
         Me.Label32.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label32.Location = New System.Drawing.Point(54, 290)
         Me.Label32.Name = "Label32"
-        Me.Label32.Size = New System.Drawing.Size(60, 12)
+        Me.Label32.Size = New System.Drawing.Size(60, 14)
         Me.Label32.TabIndex = 111
         Me.Label32.Text = "Profit"
         Me.Label32.TextAlign = System.Drawing.ContentAlignment.TopCenter
@@ -816,7 +816,7 @@ Partial Class Form1
         Me.Controls.Add(Me.Panel3)
         Me.Controls.Add(Me.Panel2)
         Me.Controls.Add(Me.PictureBox1)
-        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.HelpButton = True
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.MaximizeBox = False
