@@ -8,7 +8,7 @@ Public Class about
         InitializeComponent()
 
         Label1.Text = Application.ProductName
-        Label2.Text = "Version " & Application.ProductVersion
+        Label2.Text = "Version " & GetType(about).Assembly.GetName().Version.ToString
     End Sub
 
 End Class
