@@ -71,7 +71,8 @@ Module MainModule
     End Sub
 
     ''' <summary>
-    ''' Writes MyData back to the data file and ends the program.
+    ''' Writes MyData back to the data file and ends the program. ExitThread rather than Exit:
+    ''' Exit raises Form1_Closing again, which calls shutdown again.
     ''' </summary>
     Public Sub shutdown()
         MyData.WriteXml(DataFile, XmlWriteMode.WriteSchema)

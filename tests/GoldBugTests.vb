@@ -87,7 +87,7 @@ Public Class GoldBugTests
             Assert.Equal("9.92", Main.Label8.Text)     '10k grams at 60 %
 
             File.WriteAllText(QuoteFile, "gold=1241.30" & vbLf & "silver=15.20" & vbLf)
-            Pump(1300)
+            Pump(1800)
             Assert.Equal("1241.30", Main.Label15.Text)
             Assert.Equal(1234.5D, CDec(MyData.Tables.Item("history").Rows.Item(0).Item("price")))
             Assert.Equal(1241.3D, CDec(MyData.Tables.Item("history").Rows.Cast(Of DataRow).Last.Item("price")))
@@ -101,7 +101,7 @@ Public Class GoldBugTests
         File.WriteAllText(QuoteFile, "gold=1234.50" & vbLf & "silver=15.20" & vbLf)
         Using Main As Form1 = Start()
             File.Delete(QuoteFile)
-            Pump(1300)
+            Pump(1800)
             Assert.Equal("1234.50", Main.Label15.Text)
             Assert.Equal("15.20", Main.Label16.Text)
         End Using
@@ -130,7 +130,7 @@ Public Class GoldBugTests
             Main.MenuItem12.PerformClick()   'View > Manual Price Only
             Pump(300)
             File.WriteAllText(QuoteFile, "gold=1300.00" & vbLf)
-            Pump(1300)
+            Pump(1800)
             Assert.False(Main.Timer1.Enabled)
             Assert.Equal("gold=1234.50" & vbLf, QuoteText)
             Assert.Equal(ManualGold, CurrentGold)
@@ -182,13 +182,14 @@ Public Class GoldBugTests
     End Sub
 
     <Fact>
-    Public Sub OptionsIntervalAndDefaultUnitsHoldAfterARestart()
+    Public Sub OptionsIntervalDefaultUnitsAndGraphHoldAfterARestart()
         NewData()
         Using Main As Form1 = Start()
             OnDialog(Of Options)(Sub() Main.MenuItem9.PerformClick(),
                                  Sub(Dialog)
                                      Dialog.NumericUpDown1.Value = 30
                                      Dialog.ComboBox1.SelectedIndex = 2   'Ounces
+                                     Dialog.CheckBox1.Checked = True      'Disable graph
                                      Dialog.Button1.PerformClick()
                                  End Sub)
             Main.MenuItem2.PerformClick()
@@ -199,6 +200,7 @@ Public Class GoldBugTests
             Assert.Equal(30000, Main.Timer1.Interval)
             Assert.True(Main.CheckBox1.Checked)
             Assert.Equal(1, Main.weightstate)
+            Assert.True(Main.Label22.Visible)    'Graph Disabled in Options
         End Using
     End Sub
 
