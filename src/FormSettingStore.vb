@@ -1,5 +1,3 @@
-Imports Microsoft.Win32
-
 ''' <summary>
 ''' Keeps a form's location and size in the current user's registry under the given path, and
 ''' restores them at the next start.
