@@ -25,7 +25,7 @@ Public Class Options
             CheckBox1.Checked = DisableGraph
             ' The refinery % is kept as the fraction that AdjustPays multiplies by.
             NumericUpDown2.Value = .Item("ScrapBuyerPaysPercent") * 100
-            NumericUpDown3.Value = .Item("ManualGold")
+            NumericUpDown3.Value = ManualGold
             NumericUpDown4.Value = .Item("ManualSilver")
             TextBox1.Text = .Item("RegisteredName").ToString
             TextBox2.Text = .Item("RegistrationKey").ToString

@@ -182,6 +182,24 @@ Public Class GoldBugTests
     End Sub
 
     <Fact>
+    Public Sub OptionsShowsAndKeepsTheManualPriceSetFromTheFileMenu()
+        NewData()
+        Using Main As Form1 = Start()
+            SetManualPrice(Main, "1200")
+            Dim Shown As Decimal
+            OnDialog(Of Options)(Sub() Main.MenuItem9.PerformClick(),
+                                 Sub(Dialog)
+                                     Shown = Dialog.NumericUpDown3.Value
+                                     Dialog.Button1.PerformClick()
+                                 End Sub)
+            Pump(300)
+            Assert.Equal(1200D, Shown)
+            Assert.Equal(1200D, CurrentGold)
+            Assert.Equal("1200", Main.Label15.Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub OptionsIntervalDefaultUnitsAndGraphHoldAfterARestart()
         NewData()
         Using Main As Form1 = Start()
