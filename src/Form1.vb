@@ -999,6 +999,7 @@ Public Class Form1
             CheckBox2.Checked = False
             CheckBox1.Checked = False
             Scrapfactor = SF3
+            weightstate = 3
         End If
 
 
@@ -1007,6 +1008,7 @@ Public Class Form1
             CheckBox2.Checked = True
             CheckBox1.Checked = False
             Scrapfactor = SF2
+            weightstate = 2
         End If
 
         If DefaultUnits = 3 Then
@@ -1014,6 +1016,7 @@ Public Class Form1
             CheckBox2.Checked = False
             CheckBox1.Checked = True
             Scrapfactor = SF1
+            weightstate = 1
         End If
 
     End Sub

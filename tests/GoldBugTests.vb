@@ -210,6 +210,9 @@ Public Class GoldBugTests
                                      Dialog.CheckBox1.Checked = True      'Disable graph
                                      Dialog.Button1.PerformClick()
                                  End Sub)
+            Pump(300)
+            Assert.True(Main.CheckBox1.Checked)    'the weight is priced in ounces at once
+            Assert.Equal(1, Main.weightstate)
             Main.MenuItem2.PerformClick()
         End Using
 
