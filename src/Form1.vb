@@ -116,8 +116,7 @@ Public Class Form1
     Private Sub recalc()
 
         Try
-            ' With no weight entered, Label1 keeps its previous amount. Parse errors are swallowed
-            ' the same way.
+            ' With no weight entered, Label1 keeps its previous amount.
             If TextBox2.Text = "" Then
                 Exit Sub
             End If
@@ -150,6 +149,11 @@ Public Class Form1
             End Select
             Label1.Refresh()
         Catch ex As Exception
+            ' A weight that is no number clears the amount, so net and gross are not worked out
+            ' from the last one.
+            Label1.Text = ""
+            Label32.Text = ""
+            Label23.Text = ""
         End Try
 
     End Sub
@@ -332,6 +336,7 @@ Public Class Form1
         If DisableGraph = True Then
             G.FillRectangle(Brushes.Cornsilk, 11, 1, 152, 118)
             Label22.Visible = True
+            G.Dispose()
             Exit Sub
         Else
             Label22.Visible = False
@@ -356,6 +361,7 @@ Public Class Form1
         Catch ex As Exception
             MessageBox.Show("refreshview")
         End Try
+        G.Dispose()
     End Sub
     Private Sub drawgraph()
 
@@ -368,6 +374,7 @@ Public Class Form1
         If DisableGraph = True Then
             G.FillRectangle(Brushes.Cornsilk, 11, 1, 144, 118)
             Label22.Visible = True
+            G.Dispose()
             Exit Sub
         Else
             Label22.Visible = False
@@ -443,11 +450,15 @@ Public Class Form1
                 LastX = h + 11
             End If
         Next
+        G.Dispose()
     End Sub
     Private Sub ArrowJump()
         Dim G As Graphics
         G = PictureBox2.CreateGraphics
-        If ArrowSpacer > 0 Then Exit Sub
+        If ArrowSpacer > 0 Then
+            G.Dispose()
+            Exit Sub
+        End If
 
         ' A smaller y is higher on screen. A sharp rise of the units digit draws a downward arrow
         ' in the upper half. A sharp drop draws an upward arrow in the lower half.
@@ -470,6 +481,7 @@ Public Class Form1
               LastX - 2, 62, LastX - 2, 63)
             ArrowSpacer = 20
         End If
+        G.Dispose()
 
     End Sub
 
@@ -986,6 +998,7 @@ Public Class Form1
         drawgrid()
         drawgraph()
         optionsset = False
+        starting = False
     End Sub
 
 
