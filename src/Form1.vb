@@ -241,7 +241,7 @@ Public Class Form1
             HideTray()
         End If
 
-        If Updateunits = True Then
+        If UpdateUnits = True Then
             updatedefaultunits()
         End If
 
@@ -637,7 +637,7 @@ Public Class Form1
 
 #Region "Karat buttons set purity (Karat)"
 
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles k10.Click
+    Private Sub k10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles k10.Click
         k10.BackColor = Color.Khaki
         k14.BackColor = Color.DarkKhaki
         k18.BackColor = Color.DarkKhaki
@@ -647,7 +647,7 @@ Public Class Form1
         Karat = 0.416666666666667D
         refreshview()
     End Sub
-    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles k14.Click
+    Private Sub k14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles k14.Click
         k10.BackColor = Color.DarkKhaki
         k14.BackColor = Color.Khaki
         k18.BackColor = Color.DarkKhaki
@@ -656,7 +656,7 @@ Public Class Form1
         refreshview()
     End Sub
 
-    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles k18.Click
+    Private Sub k18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles k18.Click
         k10.BackColor = Color.DarkKhaki
         k14.BackColor = Color.DarkKhaki
         k18.BackColor = Color.Khaki
@@ -665,7 +665,7 @@ Public Class Form1
         refreshview()
     End Sub
 
-    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles k999.Click
+    Private Sub k999_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles k999.Click
         k10.BackColor = Color.DarkKhaki
         k14.BackColor = Color.DarkKhaki
         k18.BackColor = Color.DarkKhaki
