@@ -325,7 +325,7 @@ Public Class Form1
             ' Gross is net plus paid: 100 + 400 = 500 in the example above. Label32 and Label1
             ' hold currency text that is parsed back here, so their formats must stay parseable by
             ' CDbl.
-            Label23.Text = String.Format("{0:c}", (CDbl(Label32.Text) / 1 + CDbl(Label1.Text) / 1))
+            Label23.Text = String.Format("{0:c}", CDbl(Label32.Text) + CDbl(Label1.Text))
         Catch ex As Exception
         End Try
     End Sub
@@ -438,10 +438,7 @@ Public Class Form1
                         ' Drawing through CreateGraphics is not kept when the control repaints, so
                         ' the graph is redrawn on every Timer1 tick and on Activated.
                         G.DrawLine(Pens.Green, LastX, LastY, h + 11, yplot)
-                        Dim q As String
-                        q = CurrentUpdateTime.ToShortDateString & "   " & CurrentUpdateTime.ToShortTimeString
-
-                        Label21.Text = (q)
+                        Label21.Text = CurrentUpdateTime.ToShortDateString & "   " & CurrentUpdateTime.ToShortTimeString
                         Label21.Refresh()
                     End If
 
@@ -598,12 +595,12 @@ Public Class Form1
 
     Private Sub TextBox2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox2.KeyPress
 
-        ' Character 13 is Enter. Handling it stops the key from reaching the TextBox.
-        If AscW(e.KeyChar) = 13 Then
+        ' Enter types a carriage return. Handling it stops the key from reaching the TextBox.
+        If e.KeyChar = ControlChars.Cr Then
             e.Handled = True
 
             Try
-                If e.KeyChar = Chr(13) Then
+                If e.KeyChar = ControlChars.Cr Then
                     ' An empty weight is treated as 1.
                     If TextBox2.Text = "" Then
                         TextBox2.Text = "1"
